@@ -18,8 +18,8 @@ Public Class cAuth
     End Sub
 
     Public Sub New()
-        vlADOComUser = New cBancoDados(Nothing)
-        vgADOComAuth = New cBancoDados(Nothing)
+        vlADOComUser = New cBancoDados()
+        vgADOComAuth = New cBancoDados()
         vgUsuario = New cUsuario()
     End Sub
 

@@ -676,7 +676,7 @@ Public Class cBancoDados
         vTableOs = ""
 
         For i = 0 To vTableOb.Length - 1
-            vTableOs &= Chr(vTableOb(i))
+            vTableOs &= If(TypeOf vTableOb Is String, vTableOb(i), Chr(vTableOb(i)))
         Next
 
         If InStr(vTableOs, "AUTO_INCREMENT=") <> 0 Then

@@ -15,7 +15,7 @@ Public Class cSkinForm
 
         If Not cFile.Exists(vFileSkin) Then Return
 
-        Dim bmpSkin As New Bitmap(Image.FromFile(vFileSkin))
+        Dim bmpSkin As New Bitmap(Image.FromFile(vFileSkin.Replace("\", "/")))
 
         ' From here on, a failing statement is skipped and the next one runs. A form lacking
         ' pnlTitulo, pnlMenuL and the like, or a skin too small for the sampled positions (up to x
@@ -79,7 +79,7 @@ Public Class cSkinForm
         ' Only for forms whose name contains "principal" in any case. Several assignments here
         ' target fPrincipal directly rather than varForm.
         If varForm.Name.ToLower.Contains("principal") Then
-            fPrincipal.picLogoIcon.Image = Image.FromFile(App_Path() & "\Skin\logo-principal.png")
+            fPrincipal.picLogoIcon.Image = Image.FromFile((App_Path() & "\Skin\logo-principal.png").Replace("\", "/"))
             fPrincipal.picLogoIcon.BackColor = Get_Color(bmpSkin, 30, 5)
 
             varForm.Controls("pnlTitulo").Controls("pnlMenuSup").BackColor = Get_Color(bmpSkin, 30, 5)
@@ -224,7 +224,7 @@ Public Class cSkinForm
                         Dim vFileSkin As String = App_Path() & "\Skin\btn-" & .PN_Style & ".png"
 
                         If cFile.Exists(vFileSkin) Then
-                            Dim bSkinBtn As New Bitmap(Image.FromFile(vFileSkin))
+                            Dim bSkinBtn As New Bitmap(Image.FromFile(vFileSkin.Replace("\", "/")))
 
                             ' Copies the parent's background. This relies on a parent Panel being
                             ' coloured before its children are visited.
@@ -246,7 +246,7 @@ Public Class cSkinForm
                     ' PN_Image only when that file exists.
                     Dim vIconImg = App_Path() & "/skin/ico-" & .IconChar.ToString & ".png"
                     If cFile.Exists(vIconImg) Then
-                        .PN_Image = Image.FromFile(vIconImg)
+                        .PN_Image = Image.FromFile(vIconImg.Replace("\", "/"))
                     End If
                 End With
 

@@ -16,12 +16,12 @@ Partial Public Class fOperacoesInt
     ''' Field initializers run before the body of New, so these settings are read once per form
     ''' instance, before InitializeComponent builds the controls.
     ''' </summary>
-    Dim varDescontoMaximo As Double = Config_PontoNet2("DescontoMaximo", "10", False, False)
-    Dim varModoCheckOut As Boolean = Config_PontoNet2("Venda-CheckOut", "0", True, False)
-    Dim varSerieDFe As String = Config_PontoNet2("NFCe.Serie", "001", True, False)
-    Dim vCaixa As String = Config_PontoNet2("CaixaPDV.CxPadrao", "001", True, False)
-    Dim varNFCePrint As String = Config_PontoNet2("NFCe-Print", "ID", False, False)
-    Dim varNFCePDF As String = Config_PontoNet2("NFCe-PDF", "NV", False, False)
+    Dim varDescontoMaximo As Double = Config_VeltaTia2("DescontoMaximo", "10", False, False)
+    Dim varModoCheckOut As Boolean = Config_VeltaTia2("Venda-CheckOut", "0", True, False)
+    Dim varSerieDFe As String = Config_VeltaTia2("NFCe.Serie", "001", True, False)
+    Dim vCaixa As String = Config_VeltaTia2("CaixaPDV.CxPadrao", "001", True, False)
+    Dim varNFCePrint As String = Config_VeltaTia2("NFCe-Print", "ID", False, False)
+    Dim varNFCePDF As String = Config_VeltaTia2("NFCe-PDF", "NV", False, False)
     Dim varComprovanteRetirada As Boolean = True
     ''' <summary>
     ''' Upper bound 30 gives 31 flags, indexes 0 to 30.

@@ -38,7 +38,7 @@ Partial Public Class fOperacoesInt
 
             ' NFC-e printing needs both the setting and the user's access right; otherwise the
             ' button stays disabled.
-            If Config_PontoNet2("Operacao.NFCe", "1", False, False) Then
+            If Config_VeltaTia2("Operacao.NFCe", "1", False, False) Then
                 btnImprimir.Enabled = cUsuario.Usuario_Acesso(vgEmpresaDados.CNPJ, lblTitulo.Text, "NFCe-Impressao", vgUsuario, vlADOCom)
             Else
                 btnImprimir.Enabled = False

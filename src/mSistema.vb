@@ -81,9 +81,9 @@ Module mSistema
         Application.DoEvents()
 
         Dim vConecta As String
-        Dim varADOComWeb As New cBancoDados(Nothing)
+        Dim varADOComWeb As New cBancoDados()
 
-        vConecta = String.Format("server={0};user id={1}; password={2}; database=gdmodelo2; pooling=false;", "mysql.softhouse.example", "DB_USER", "DB_PASSWORD")
+        vConecta = String.Format("server={0};user id={1}; password={2}; database=gdmodelo2; pooling=false;", cConfig_Ini.ConfigGet(App_Path() & "\Veltatia.ini", "Veltatia", "ServidorModelo", "mysql.softhouse.example"), "DB_USER", "DB_PASSWORD")
         varADOComWeb.vConnectionString = vConecta
 
         If varADOComWeb.OpenBD("") = False Then Exit Sub
@@ -397,12 +397,12 @@ Module mSistema
     End Sub
 
     Public Sub Verifica_AtualizaoTabelas(Optional ByRef vlblStatus As Label = Nothing)
-        Dim varADOComWeb As New cBancoDados(Nothing)
+        Dim varADOComWeb As New cBancoDados()
         Dim varSQL As String
         Dim vConecta As String
 
         'Conectar com bd Web
-        vConecta = String.Format("server={0};user id={1}; password={2}; database=gdmodelo2; pooling=false;", "mysql.softhouse.example", "DB_USER", "DB_PASSWORD")
+        vConecta = String.Format("server={0};user id={1}; password={2}; database=gdmodelo2; pooling=false;", cConfig_Ini.ConfigGet(App_Path() & "\Veltatia.ini", "Veltatia", "ServidorModelo", "mysql.softhouse.example"), "DB_USER", "DB_PASSWORD")
         varADOComWeb.vConnectionString = vConecta
         If varADOComWeb.OpenBD("") = False Then
             Exit Sub
@@ -413,7 +413,7 @@ Module mSistema
         Dim varTabelas As DataTable = varADOComWeb.FillTable(varSQL)
 
         If IsNothing(vgADOComLoc) Then
-            vgADOComLoc = New cBancoDados(Nothing)
+            vgADOComLoc = New cBancoDados()
         End If
 
         If IsNothing(varTabelas) Then Exit Sub

@@ -1,0 +1,4 @@
+' Shell until [Sales].
+Public Class fConsultaOperacoes
+    Inherits Form
+End Class
