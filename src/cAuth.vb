@@ -74,6 +74,7 @@ Public Class cAuth
         vlRowBuilder = Me.FindRow(vPUK, "configpn", "Codigo = '" & MySqlHelper.EscapeString(If(varCodigo, "")) & "'")
         If vgRowNew <> vRowRet.Erro Then
             With vgDataRow
+                .Item("Codigo") = varCodigo
                 .Item("Valor") = varValor
             End With
             Return Me.UpdateRow(vPUK, vlRowBuilder)

@@ -1,5 +1,3 @@
-Imports MySql.Data.MySqlClient
-
 ''' <summary>
 ''' The test shop: the database veltatia_teste (Veltatia.ini beside the tests), made afresh and
 ''' given its tables by the program's own sync from the model stand-in, its company loaded and the
@@ -8,10 +6,7 @@ Imports MySql.Data.MySqlClient
 Public Class Ambiente
 
     Public Sub New()
-        Using vCon As New MySqlConnection("server=localhost;user id=app_user;password=<db-password>;pooling=false")
-            vCon.Open()
-            Call New MySqlCommand("DROP DATABASE IF EXISTS veltatia_teste; CREATE DATABASE veltatia_teste", vCon).ExecuteNonQuery()
-        End Using
+        BancoNovo.Modelo("DROP DATABASE IF EXISTS veltatia_teste; CREATE DATABASE veltatia_teste", True)
         vgVersaoNome = "Corcel"
         vgVersaoBuild = GetType(fSplash).Assembly.GetName().Version.ToString
         vgSistemaSubVersao = "Gold"
@@ -40,4 +35,45 @@ End Class
 <CollectionDefinition("Corcel", DisableParallelization:=True)>
 Public Class ColecaoCorcel
     Implements ICollectionFixture(Of Ambiente)
+End Class
+
+''' <summary>
+''' A fresh shop database of its own, synced from the model through the program's path, for the
+''' tests that change the model.
+''' </summary>
+Public Class BancoNovo
+    Implements IDisposable
+
+    Public ReadOnly Nome As String
+    Public ReadOnly BD As cBancoDados
+    Private ReadOnly vAnterior As cBancoDados
+
+    Public Sub New(ByVal varNome As String)
+        Nome = varNome
+        Modelo("DROP DATABASE IF EXISTS " & Nome & "; CREATE DATABASE " & Nome, True)
+        BD = New cBancoDados()
+        BD.vConnectionString = "server=localhost;user id=app_user;password=<db-password>;database=" & Nome & ";pooling=false"
+        vAnterior = vgADOComLoc
+        vgADOComLoc = BD
+        Verifica_AtualizaoTabelas(New Label)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        vgADOComLoc = vAnterior
+        BD.vADOComLoc.Close()
+        Modelo("DROP DATABASE IF EXISTS " & Nome, True)
+    End Sub
+
+    ''' <summary>
+    ''' A command on the model stand-in (gdmodelo2), or, with varLoja, as the shop's user.
+    ''' </summary>
+    Public Shared Sub Modelo(ByVal varSQL As String, Optional ByVal varLoja As Boolean = False)
+        Dim vConecta As String = If(varLoja, "server=localhost;user id=app_user;password=<db-password>;pooling=false",
+                                    "server=localhost;user id=DB_USER;password=DB_PASSWORD;database=gdmodelo2;pooling=false")
+        Using vCon As New MySql.Data.MySqlClient.MySqlConnection(vConecta)
+            vCon.Open()
+            Call New MySql.Data.MySqlClient.MySqlCommand(varSQL, vCon).ExecuteNonQuery()
+        End Using
+    End Sub
+
 End Class
