@@ -24,6 +24,15 @@ Public Class Ambiente
         Return SQL_Comando(vgADOComLoc, varSQL, varValores)
     End Function
 
+    ''' <summary>
+    ''' A valid CNPJ not used before, so the billing stand-in, which keeps its data while it runs, sees
+    ''' a new customer.
+    ''' </summary>
+    Public Shared Function NovoCNPJ() As String
+        Dim vBase As String = (10000000 + New Random().Next(89999999)).ToString & "0001"
+        Return Enumerable.Range(0, 100).Select(Function(d) vBase & d.ToString("00")).First(Function(c) cFormat.Confere_CPF_CNPJ(c))
+    End Function
+
     Public Shared Function Valor(ByVal varSQL As String, ParamArray varValores() As Object) As String
         Dim vDt As DataTable = SQL_Tabela(vgADOComLoc, varSQL, varValores)
         If vDt.Rows.Count = 0 Then Return Nothing

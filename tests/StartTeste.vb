@@ -33,6 +33,7 @@ Public Class StartTeste
             Global.Corcel.My.MyProject.Forms.fPrincipal.Close()
             Assert.True(Espera(Function() vSplash.IsDisposed))
         Finally
+            Global.Corcel.My.MyProject.Forms.fPrincipal.Close()
             cConfig_Ini.ConfigSet(vIni, "Veltatia", "BDCliente", "veltatia_teste")
             vgADOComLoc = vLoc
             MUsuarios.vgUsuario = vUsuario
@@ -100,21 +101,23 @@ Public Class StartTeste
     <Fact>
     Public Sub Principal_RegistraNaCobrancaSoCNPJValidoESuporteListaCobrancas()
         Dim vEmpresa As NFeEmitente = vgEmpresaDados
+        Dim vValido As String = Ambiente.NovoCNPJ()
+        Dim vInvalido As String = vValido.Substring(0, 13) & ((Val(vValido.Substring(13)) + 1) Mod 10)
         Try
-            For Each vCNPJ In {"34028316000103", "34028316000100"}
+            For Each vCNPJ In {vValido, vInvalido}
                 vgEmpresaDados = New NFeEmitente With {.CNPJ = vCNPJ, .Nome = "Loja " & vCNPJ}
                 Dim vP As fPrincipal = Forms.fPrincipal
                 vP.Show()
                 vP.Close()
             Next
             Dim vConta As New cPNAuth
-            vConta.GetCliente("34028316000100", "PI2")
+            vConta.GetCliente(vInvalido, "PI2")
             Assert.Equal("", vConta.KeyID)
-            vConta.GetCliente("34028316000103", "PI2")
+            vConta.GetCliente(vValido, "PI2")
             Assert.NotEqual("", vConta.KeyID)
             Assert.True(vConta.AddCobranca(New cPNAuth.Cobranca With {.DataVencimento = Today.AddDays(-5), .Valor = 89, .Descricao = "Mensalidade"}))
 
-            vgEmpresaDados = New NFeEmitente With {.CNPJ = "34028316000103"}
+            vgEmpresaDados = New NFeEmitente With {.CNPJ = vValido}
             Dim vPrincipal As fPrincipal = Forms.fPrincipal
             vPrincipal.Show()
             vPrincipal.btnSuporte.PerformClick()
@@ -123,8 +126,8 @@ Public Class StartTeste
             Assert.Equal("Mensalidade", vCorpo.grdCobrancas.Rows(0).Cells(0).Value)
             Assert.Equal("Aguardando", vCorpo.grdCobrancas.Rows(0).Cells(3).Value)
             Assert.Equal("5", vCorpo.lblDiasPendente.Text)
-            vPrincipal.Close()
         Finally
+            Forms.fPrincipal.Close()
             vgEmpresaDados = vEmpresa
         End Try
     End Sub

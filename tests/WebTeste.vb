@@ -11,20 +11,21 @@ Public Class WebTeste
     <Fact>
     Public Sub AddCliente_DepoisGetClienteAcha()
         Dim vNovo As New cPNAuth
-        Assert.True(vNovo.AddCliente("52998224725", "Fulano", "PI2", "", False))
+        Dim vCNPJ As String = Ambiente.NovoCNPJ()
+        Assert.True(vNovo.AddCliente(vCNPJ, "Fulano", "PI2", "", False))
         Assert.NotEqual("", vNovo.KeyID)
         Dim vBusca As New cPNAuth
-        vBusca.GetCliente("52998224725", "PI2")
+        vBusca.GetCliente(vCNPJ, "PI2")
         Assert.Equal(vNovo.KeyID, vBusca.KeyID)
         Dim vOutro As New cPNAuth
-        vOutro.GetCliente("52998224725", "OUTRO")
+        vOutro.GetCliente(vCNPJ, "OUTRO")
         Assert.Equal("", vOutro.KeyID)
     End Sub
 
     <Fact>
     Public Sub Cobrancas_PendentesContamDiasEPagaDeixaDeContar()
         Dim vConta As New cPNAuth
-        Assert.True(vConta.AddCliente("11444777000161", "Loja Cobrada", "PI2", "Prime", True))
+        Assert.True(vConta.AddCliente(Ambiente.NovoCNPJ(), "Loja Cobrada", "PI2", "Prime", True))
         Dim vAntiga As New cPNAuth.Cobranca With {.DataVencimento = Today.AddDays(-10), .Valor = 130.5, .Descricao = "Parcela 1"}
         Dim vRecente As New cPNAuth.Cobranca With {.DataVencimento = Today.AddDays(-3), .Valor = 89, .Descricao = "Mensalidade"}
         Assert.True(vConta.AddCobranca(vAntiga))
