@@ -13,8 +13,8 @@ Public Class fUsuarioLogon
     Friend WithEvents txtCodigo As New PN_Text With {.Name = "txtCodigo", .Location = New Point(120, 20), .Size = New Size(180, 26), .PNFormato = PN_Text.TextFormato.PInteiro}
     Friend WithEvents txtPUK As New PN_Text With {.Name = "txtPUK", .Location = New Point(120, 56), .Size = New Size(180, 26), .Password = True}
     Friend WithEvents lblMensagem As New Label With {.Name = "lblMensagem", .Location = New Point(20, 92), .Size = New Size(300, 22), .ForeColor = Color.Firebrick}
-    Friend WithEvents btnEntrar As New PN_BtnFA With {.Name = "btnEntrar", .Text = "Entrar", .Location = New Point(120, 120), .Size = New Size(90, 32), .IconChar = FontAwesome.Sharp.IconChar.Check}
-    Friend WithEvents btnCancelar As New PN_BtnFA With {.Name = "btnCancelar", .Text = "Cancelar", .Location = New Point(214, 120), .Size = New Size(90, 32),
+    Friend WithEvents btnEntrar As New PN_BtnFA With {.Name = "btnEntrar", .BackColor = Color.FromArgb(22, 112, 201), .FlatStyle = FlatStyle.Flat, .Text = "Entrar", .Location = New Point(120, 120), .Size = New Size(90, 32), .IconChar = FontAwesome.Sharp.IconChar.Check}
+    Friend WithEvents btnCancelar As New PN_BtnFA With {.Name = "btnCancelar", .BackColor = Color.FromArgb(22, 112, 201), .FlatStyle = FlatStyle.Flat, .Text = "Cancelar", .Location = New Point(214, 120), .Size = New Size(90, 32),
         .IconChar = FontAwesome.Sharp.IconChar.Times, .DialogResult = DialogResult.Cancel}
 
     Public Sub New()
