@@ -327,6 +327,8 @@ Partial Public Class fOperacoesInt
             ' whole grid read-only.
             If lblOpOrig.Text <> "VDR" Then grdProdutos.ReadOnly = True
         End If
+        txtDescontoRS.Text = cFormat.Moeda(row("ValorDesconto").ToString, "", -1)
+        vDescontoEmReais = True
         Calcula_Total()
     End Sub
     Private Sub Procura_TipoOPI(ByVal varCodigoOPI As String)

@@ -19,10 +19,10 @@ Public Module Tela
     ''' <summary>
     ''' Runs varAcao on the first open form of type T once it shows (typically a modal dialog).
     ''' </summary>
-    Public Sub QuandoAbrir(Of T As Form)(ByVal varAcao As Action(Of T))
+    Public Sub QuandoAbrir(Of T As Form)(ByVal varAcao As Action(Of T), Optional ByVal varTitulo As String = Nothing)
         Dim vTimer As New Timer With {.Interval = 100}
         AddHandler vTimer.Tick, Sub()
-                                    Dim vForm = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+                                    Dim vForm = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible And (varTitulo Is Nothing OrElse f.Text = varTitulo))
                                     If IsNothing(vForm) Then Exit Sub
                                     vTimer.Stop()
                                     vTimer.Dispose()
