@@ -11,6 +11,13 @@ Module Funcoes
     End Function
 
     ''' <summary>
+    ''' A number typed or shown in the shop's format ("1.234,56"), 0 when it is not one.
+    ''' </summary>
+    Public Function Numero(ByVal varValor As Object) As Double
+        Return If(IsNumeric(varValor), CDbl(varValor), 0)
+    End Function
+
+    ''' <summary>
     ''' Extracts every entry of a RAR (or any archive SharpCompress reads) into varPasta. A missing
     ''' or unreadable archive returns False and extracts nothing.
     ''' </summary>

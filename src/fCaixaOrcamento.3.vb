@@ -3,10 +3,6 @@ Partial Public Class fCaixaOrcamento
     ' Drag offsets of the title label (ck, cl) and of the title panel (cm, cn).
     Dim ck, cl, cm, cn As Integer
 
-    Private Shared Function Numero(ByVal varValor As Object) As Double
-        Return If(IsNumeric(varValor), CDbl(varValor), 0)
-    End Function
-
     Private Shared Function Moeda(ByVal varValor As Double) As String
         Return cFormat.Moeda(varValor, "0,00", 2)
     End Function

@@ -9,10 +9,6 @@ Partial Public Class fOperacoesInt
     ''' </summary>
     Dim vDescontoEmReais As Boolean = False
 
-    Private Shared Function Numero(ByVal varValor As Object) As Double
-        Return If(IsNumeric(varValor), CDbl(varValor), 0)
-    End Function
-
     ''' <summary>
     ''' Quantity times unit price into colbSubTotalOrig, and less the row's discount % into
     ''' colbSubtotal.

@@ -60,6 +60,9 @@ Public Class StartTeste
                 Assert.Equal(vCaso.Item3, vP.pnlBody.Controls.OfType(Of Form).Single.Name)
                 Assert.True(CType(vCaso.Item1, PN_BtnFA).PN_Checked)
             Next
+            Ambiente.SQL("Insert into caixa_previsto (CodigoPC, DataPrevista, Valor, Orcamento) values ('1.01', @p0, 900, '1'), ('2.01', @p0, 250.5, '1')", New Date(Today.Year, Today.Month, 1))
+            vP.btnMFinanceiro.PerformClick()
+            Assert.Equal("649,50", CType(Forms.fBodyFinanceiro, fBodyFinanceiro).lblSaldo.Text)
             Assert.False(vP.btnMCaixa.PN_Checked)
 
             vP.btnMVendas.PerformClick()
@@ -72,7 +75,7 @@ Public Class StartTeste
             Assert.True(Forms.fEmissaoNFe.Visible)
             Forms.fEmissaoNFe.Close()
         Finally
-            Ambiente.SQL("Delete from configpn Where Codigo = 'TelaVendas-Padrao' and Terminal = '001'")
+            Ambiente.SQL("Delete from configpn Where Codigo = 'TelaVendas-Padrao' and Terminal = '001'; Delete from caixa_previsto Where Valor in (900, 250.5)")
             vP.Close()
         End Try
     End Sub
