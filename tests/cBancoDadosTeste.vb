@@ -30,4 +30,25 @@ Public Class cBancoDadosTeste
         Assert.Equal(-999, vBD.Comando_SQL("Delete from tabela_que_nao_existe"))
     End Sub
 
+    <Fact>
+    Public Sub OpenBD_LeServidorELoginCifradoDoIni()
+        Dim vIni As String = App_Path() & "/LojaIni.ini"
+        IO.File.Delete(vIni)
+        cConfig_Ini.ConfigSet(vIni, "LojaIni", "BDCliente", "veltatia_teste")
+        cConfig_Ini.ConfigSet(vIni, "LojaIni", "BDLogin", cFuncoes.Cripto("app_user"))
+        cConfig_Ini.ConfigSet(vIni, "LojaIni", "BDSenha", cFuncoes.Cripto("errada"))
+        cConfig_Ini.ConfigSet(vIni, "Outra", "BDSenha", "x")
+        Assert.Equal("padrão", cConfig_Ini.ConfigGet(vIni, "LojaIni", "Falta", "padrão"))
+
+        Dim vErrada As New cBancoDados("LojaIni")
+        Assert.False(vErrada.OpenBD(""))
+        Assert.NotEqual("", vErrada.vMessage)
+
+        cConfig_Ini.ConfigSet(vIni, "LojaIni", "BDSenha", cFuncoes.Cripto("<db-password>"))
+        Assert.Equal(2, IO.File.ReadAllLines(vIni).Count(Function(l) l.StartsWith("BDSenha=")))
+        Dim vCerta As New cBancoDados("LojaIni")
+        Assert.Equal("veltatia_teste", vCerta.GetBancoDados())
+        vCerta.vADOComLoc.Close()
+    End Sub
+
 End Class
