@@ -15,7 +15,9 @@ Public Class StartTeste
                                               f.txtPUK.Text = "9999"
                                               f.btnEntrar.PerformClick()
                                               vRecusado = f.lblMensagem.Text
-                                              f.txtPUK.Text = "1234"
+                                              Ambiente.SQL("Insert into usuarios (Codigo, Nome, SenhaPUK, Ativo) values ('002', 'Maria Caixa', '4321', '1')")
+                                              f.txtCodigo.Text = "2"
+                                              f.txtPUK.Text = "4321"
                                               f.btnEntrar.PerformClick()
                                           End Sub)
             Dim vSplash As New fSplash
@@ -26,8 +28,8 @@ Public Class StartTeste
             Assert.Equal("veltatia_inicio", vgADOComLoc.GetBancoDados())
             Assert.Equal(15, vgADOComLoc.FillTable("show tables").Rows.Count)
             Assert.Equal("Loja 001", vgEmpresaDados._Apelido)
-            Assert.Equal("Administrador", MUsuarios.vgUsuario.Nome)
             Invoca(Global.Corcel.My.MyProject.Forms.fPrincipal, "fPrincipal_Activated", Nothing, EventArgs.Empty)
+            Assert.Equal("Maria Caixa", Global.Corcel.My.MyProject.Forms.fPrincipal.btnUser.Text)
             Assert.Equal("Loja 001", Global.Corcel.My.MyProject.Forms.fPrincipal.btnLoja.Text)
             Assert.Equal("Gold-Ver. " & vgVersaoBuild, Global.Corcel.My.MyProject.Forms.fPrincipal.LblVersao.Text)
             Global.Corcel.My.MyProject.Forms.fPrincipal.Close()
