@@ -134,7 +134,7 @@ Partial Public Class fCaixaOrcamento
         If Not cboAno.Items.Contains(vAno.ToString) Then cboAno.Items.Add(vAno.ToString)
         cCombobox.SetIndex(cboAno, vAno.ToString, 0)
         Dim vMesFim As Integer = If(dtEditFim.Value.Year > vAno, 12, dtEditFim.Value.Month)
-        Dim vMeses = grdPrevisao.Columns.Cast(Of DataGridViewColumn).Where(Function(c) Not IsNothing(c.Tag)).ToList
+        Dim vMeses = ColunasMes()
         For Each vColuna In vMeses
             vColuna.Visible = vColuna.Tag >= dtEditIni.Value.Month And vColuna.Tag <= vMesFim
         Next
@@ -157,13 +157,20 @@ Partial Public Class fCaixaOrcamento
     End Sub
 
     ''' <summary>
+    ''' The forecast's month columns (their Tag is the month number).
+    ''' </summary>
+    Private Function ColunasMes() As List(Of DataGridViewColumn)
+        Return grdPrevisao.Columns.Cast(Of DataGridViewColumn).Where(Function(c) Not IsNothing(c.Tag)).ToList
+    End Function
+
+    ''' <summary>
     ''' Each plan's year total and the forecast receipts and expenses.
     ''' </summary>
     Private Sub Totaliza_Previsao()
         Dim vReceitas As Double = 0
         Dim vDespesas As Double = 0
         For Each vLinha As DataGridViewRow In grdPrevisao.Rows
-            Dim vTotal As Double = grdPrevisao.Columns.Cast(Of DataGridViewColumn).Where(Function(c) Not IsNothing(c.Tag)).Sum(Function(c) Numero(vLinha.Cells(c.Index).Value))
+            Dim vTotal As Double = ColunasMes().Sum(Function(c) Numero(vLinha.Cells(c.Index).Value))
             vLinha.Cells("colPTotal").Value = vTotal
             If vLinha.Cells("colPTipoES").Value = "E" Then vReceitas += vTotal Else vDespesas += vTotal
         Next
@@ -186,7 +193,7 @@ Partial Public Class fCaixaOrcamento
         Application.DoEvents()
         Dim vAno As Integer = CInt(cboAno.Text)
         For Each vLinha As DataGridViewRow In grdPrevisao.Rows
-            For Each vColuna In grdPrevisao.Columns.Cast(Of DataGridViewColumn).Where(Function(c) Not IsNothing(c.Tag) AndAlso c.Visible)
+            For Each vColuna In ColunasMes().Where(Function(c) c.Visible)
                 Dim vData As New Date(vAno, vColuna.Tag, 1)
                 Dim vValor As Double = Numero(vLinha.Cells(vColuna.Index).Value)
                 SQL_Comando(vlADOCom, "Delete from caixa_previsto Where Orcamento = '1' and CodigoPC = @p0 and DataPrevista = @p1", vLinha.Cells("colPCodigo").Value, vData)
