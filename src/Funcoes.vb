@@ -22,6 +22,8 @@ Module Funcoes
     ''' or unreadable archive returns False and extracts nothing.
     ''' </summary>
     Public Function RAR_Descompacta(ByVal varArquivo As String, ByVal varPasta As String) As Boolean
+        varArquivo = cFile.Caminho(varArquivo)
+        varPasta = cFile.Caminho(varPasta)
         If Not cFile.Exists(varArquivo) Then Return False
         Try
             cFile.MKDirSub(varPasta, False)

@@ -23,7 +23,7 @@ Public Class NFe_VeltaTia
         End If
         Dim vDoc As XDocument
         Try
-            vDoc = XDocument.Load(varArquivo.Replace("\", "/"))
+            vDoc = XDocument.Load(cFile.Caminho(varArquivo))
         Catch ex As Exception
             mPNAlert.ShowAlert("XML da NF-e inválido.", mPNAlert.PNAlertType.Error, ex.Message)
             Exit Sub
@@ -38,9 +38,9 @@ Public Class NFe_VeltaTia
             {"DataEmissao", cFormat.Data(Strings.Left(Valor(vIde, "dhEmi") & Valor(vIde, "dEmi"), 10))},
             {"Chave", If(IsNothing(vInf), "", If(vInf.Attribute("Id")?.Value, "").Replace("NFe", ""))},
             {"EmitenteNome", Valor(vEmit, "xNome")}, {"EmitenteCNPJ", cFormat.Format_CPFCNPJ(Valor(vEmit, "CNPJ"), False)},
-            {"EmitenteMunicipio", Valor(vEmit, "xMun")}, {"EmitenteUF", Valor(vEmit, "UF")},
+            {"EmitenteMunicipio", Valor(No(vEmit, "enderEmit"), "xMun")}, {"EmitenteUF", Valor(No(vEmit, "enderEmit"), "UF")},
             {"DestinatarioNome", Valor(vDest, "xNome")}, {"DestinatarioCPF", cFormat.Format_CPFCNPJ(Valor(vDest, "CNPJ") & Valor(vDest, "CPF"), False)},
-            {"DestinatarioMunicipio", Valor(vDest, "xMun")}, {"DestinatarioUF", Valor(vDest, "UF")},
+            {"DestinatarioMunicipio", Valor(No(vDest, "enderDest"), "xMun")}, {"DestinatarioUF", Valor(No(vDest, "enderDest"), "UF")},
             {"ValorTotal", Numero(Valor(No(vDoc.Root, "ICMSTot"), "vNF"), 2)}}
 
         vItens = New DataTable("det")

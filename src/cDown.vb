@@ -5,6 +5,7 @@
 Public Class cDown
 
     Public Function Web_Down(ByVal varURL As String, ByVal varArquivo As String, ByRef vlblStatus As Label) As Boolean
+        varArquivo = cFile.Caminho(varArquivo)
         Try
             Dim vPasta As String = IO.Path.GetDirectoryName(varArquivo)
             If vPasta <> "" Then cFile.MKDirSub(vPasta, False)

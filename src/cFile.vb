@@ -1,7 +1,16 @@
 Public Class cFile
 
+    ''' <summary>
+    ''' The path spelt with this system's own separator. Under Mono a "\" (as in the program's C:\
+    ''' paths) is a separator to some calls and part of a name to others, so every path that this
+    ''' class, cDown and RAR_Descompacta write, test or read goes through here first.
+    ''' </summary>
+    Public Shared Function Caminho(ByVal varArquivo As String) As String
+        Return varArquivo.Replace("\"c, IO.Path.DirectorySeparatorChar)
+    End Function
+
     Public Shared Function Exists(ByVal varArquivo As String) As Boolean
-        Return IO.File.Exists(varArquivo)
+        Return IO.File.Exists(Caminho(varArquivo))
     End Function
 
     ''' <summary>
@@ -11,9 +20,9 @@ Public Class cFile
     Public Shared Sub GravaTXT(ByVal varArquivo As String, ByVal varTexto As String, ByVal varAdiciona As Boolean)
         Try
             If varAdiciona Then
-                IO.File.AppendAllText(varArquivo, varTexto & vbCrLf, System.Text.Encoding.UTF8)
+                IO.File.AppendAllText(Caminho(varArquivo), varTexto & vbCrLf, System.Text.Encoding.UTF8)
             Else
-                IO.File.WriteAllText(varArquivo, varTexto, System.Text.Encoding.UTF8)
+                IO.File.WriteAllText(Caminho(varArquivo), varTexto, System.Text.Encoding.UTF8)
             End If
         Catch ex As Exception
         End Try
@@ -25,7 +34,7 @@ Public Class cFile
     Public Shared Function ReadAll(ByVal varArquivo As String, ByVal varEncoding As System.Text.Encoding) As String
         If Not Exists(varArquivo) Then Return Nothing
         Try
-            Return IO.File.ReadAllText(varArquivo, varEncoding)
+            Return IO.File.ReadAllText(Caminho(varArquivo), varEncoding)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -36,7 +45,7 @@ Public Class cFile
     ''' </summary>
     Public Shared Sub MKDirSub(ByVal varPasta As String, ByVal varLog As Boolean)
         Try
-            IO.Directory.CreateDirectory(varPasta)
+            IO.Directory.CreateDirectory(Caminho(varPasta))
         Catch ex As Exception
             If varLog Then AddLogArqTXT("MKDirSub " & varPasta & " : " & ex.Message)
         End Try

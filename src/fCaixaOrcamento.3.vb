@@ -164,18 +164,13 @@ Partial Public Class fCaixaOrcamento
     End Function
 
     ''' <summary>
-    ''' Each plan's year total and the forecast receipts and expenses.
+    ''' Each plan's year total (the Previsão page has no total labels of its own; lblTotReceitas and
+    ''' lblTotDespesas belong to the Consulta).
     ''' </summary>
     Private Sub Totaliza_Previsao()
-        Dim vReceitas As Double = 0
-        Dim vDespesas As Double = 0
         For Each vLinha As DataGridViewRow In grdPrevisao.Rows
-            Dim vTotal As Double = ColunasMes().Sum(Function(c) Numero(vLinha.Cells(c.Index).Value))
-            vLinha.Cells("colPTotal").Value = vTotal
-            If vLinha.Cells("colPTipoES").Value = "E" Then vReceitas += vTotal Else vDespesas += vTotal
+            vLinha.Cells("colPTotal").Value = ColunasMes().Sum(Function(c) Numero(vLinha.Cells(c.Index).Value))
         Next
-        lblTotReceitas.Text = Moeda(vReceitas)
-        lblTotDespesas.Text = Moeda(vDespesas)
     End Sub
 
     Private Sub grdPrevisao_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grdPrevisao.CellEndEdit

@@ -42,6 +42,7 @@ Partial Public Class fOperacoesInt
             txtVendedor.Visible = True
             lblVendedor.Visible = True
             btnFindVd.Visible = True
+            grdProdutos.Columns("colbVendedor").Visible = True
             Exit Sub
         End If
 
@@ -183,6 +184,7 @@ Partial Public Class fOperacoesInt
     End Sub
 
     Public Sub Procura_DFe(ByVal varIdDFe As Integer)
+        Limpa_Tela()
         ' varIdDFe is an Integer, so only digits reach the query text.
         Dim row As DataRow = vlADOCom.FindRow("dfec", "Id = '" & varIdDFe & "'")
         Procura_Cliente(row("ParticipanteId").ToString, False)
@@ -246,9 +248,8 @@ Partial Public Class fOperacoesInt
         txtVendedor.Text = row("CodigoVendedor").ToString
         Procura_Vendedor()
         cCombobox.SetIndex(cboTele, cFormat.Moeda(row("ValorTele").ToString, "", -1), 0)
-        Procura_Cliente(row("CodigoCliente"), False)
+        If row("CodigoCliente").ToString = "" Then Procura_Cliente(row("CPF").ToString, True) Else Procura_Cliente(row("CodigoCliente"), False)
 
-        txtObservacao.Text = row("Observacao")
 
         '--- Produtos 
         Dim sSQL As String = "Select *, usuarios.nome as NomeVendedor from opinternai left join usuarios on opinternai.CodigoVendedor = usuarios.codigo Where opinternai.Id_Referencia = 'OPC-" & MySqlHelper.EscapeString(varIdOp) & "' "
@@ -327,6 +328,7 @@ Partial Public Class fOperacoesInt
             ' whole grid read-only.
             If lblOpOrig.Text <> "VDR" Then grdProdutos.ReadOnly = True
         End If
+        txtObservacao.Text = row("Observacao")
         txtDescontoRS.Text = cFormat.Moeda(row("ValorDesconto").ToString, "", -1)
         vDescontoEmReais = True
         Calcula_Total()

@@ -8,6 +8,10 @@ Partial Public Class fOperacoesInt
     ''' True when the header discount was last typed in R$, False when in %.
     ''' </summary>
     Dim vDescontoEmReais As Boolean = False
+    ''' <summary>
+    ''' The screen's size and place before it was maximised, put back by btnMax.
+    ''' </summary>
+    Dim vBoundsNormal As Rectangle
 
     ''' <summary>
     ''' Quantity times unit price into colbSubTotalOrig, and less the row's discount % into
@@ -66,11 +70,13 @@ Partial Public Class fOperacoesInt
     ''' total in large print.
     ''' </summary>
     Private Sub MaximizeCheckOut()
-        WindowState = FormWindowState.Maximized
-        btnMax.IconChar = FontAwesome.Sharp.IconChar.WindowRestore
+        If btnMax.IconChar <> FontAwesome.Sharp.IconChar.WindowRestore Then btnMax_Click(btnMax, EventArgs.Empty)
         pnlMenuL.Visible = False
         pnlLogo.Visible = True
-        pnlLogo.Width = Math.Max(pnlBody.Width - 900, 0)
+        pnlLogo.Width = Math.Max(pnlBody.Width - grdProdutos.Right - 20, 0)
+        ' The large total below its caption, under the net total, growing up into free space only.
+        Dim vAltura As Integer = Label11.Height + lblTotalCheckOut.PreferredHeight
+        pnlSubtotal.SetBounds(pnlSubtotal.Left, Math.Max(pnlSubtotal.Bottom - vAltura, lblTotalLiquido.Bottom), pnlSubtotal.Width, vAltura)
         pnlSubtotal.Visible = True
     End Sub
 
@@ -233,6 +239,7 @@ Partial Public Class fOperacoesInt
         pGeral.Dispose()
 
         If vCodigo <> "" Then
+            grdProdutos.CurrentCell = grdProdutos.Rows(grdProdutos.Rows.Count - 1).Cells("colbCodigoProduto")
             Procura_Produto(vCodigo, -1)
             Calcula_Total()
         End If
@@ -301,11 +308,19 @@ Partial Public Class fOperacoesInt
         mPNAlert.ShowAlert("Retorno gravado.", mPNAlert.PNAlertType.Success, "")
     End Sub
 
+    ''' <summary>
+    ''' Maximises or restores by the state the icon keeps (Mono reads WindowState as Normal again
+    ''' after a maximise); restoring puts back the size and place the screen had.
+    ''' </summary>
     Private Sub btnMax_Click(sender As Object, e As EventArgs) Handles btnMax.Click
-        If WindowState = FormWindowState.Maximized Then
+        If btnMax.IconChar = FontAwesome.Sharp.IconChar.WindowRestore Then
+            Hide()
             WindowState = FormWindowState.Normal
+            Bounds = vBoundsNormal
+            Show()
             btnMax.IconChar = FontAwesome.Sharp.IconChar.WindowMaximize
         Else
+            vBoundsNormal = Bounds
             WindowState = FormWindowState.Maximized
             btnMax.IconChar = FontAwesome.Sharp.IconChar.WindowRestore
         End If

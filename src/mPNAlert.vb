@@ -32,7 +32,8 @@ Module mPNAlert
                                     vAlerta.Close()
                                 End Sub
         AddHandler vTexto.Click, Sub() vAlerta.Close()
-        vAlerta.Show()
+        ' Owned by the main window while it is open, so that the window manager keeps it above it.
+        vAlerta.Show(Application.OpenForms("fPrincipal"))
         vTimer.Start()
     End Sub
 

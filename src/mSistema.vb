@@ -20,7 +20,7 @@ Module mSistema
                 If IsNothing(vlblStatus.Text) = False Then
                     vlblStatus.Text = "Atualização disponível : " & varVersaoEXE
                 End If
-                Atualiza_Versao_EXE()
+                Atualiza_Versao_EXE(vlblStatus)
             End If
             If varVersaoEXE.Contains("Err") = False Then ProgramasAuxiliares(vlblStatus)
         Catch ex As Exception

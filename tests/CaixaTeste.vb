@@ -44,6 +44,9 @@ Public Class CaixaTeste
 
     <Fact>
     Public Sub Previsao_MesEditadoMudaTotaisEFicaGravado()
+        vTela.dtPrevistoIni.Value = New Date(2031, 3, 1)
+        vTela.dtPrevistoFim.Value = New Date(2031, 3, 1)
+        vTela.btnAtualizar.PerformClick()
         vTela.btnADemonstrativo.PerformClick()
         Assert.Same(vTela.TabPage5, vTela.tabAbas.SelectedTab)
         Assert.True(vTela.btnADemonstrativo.PN_Checked)
@@ -60,8 +63,7 @@ Public Class CaixaTeste
         vGrade.EditingControl.Text = "1500"
         vGrade.EndEdit()
         Assert.Equal(6500.0, vVendas.Cells("colPTotal").Value)
-        Assert.Equal("6.500,00", vTela.lblTotReceitas.Text)
-        Assert.Equal("1.200,00", vTela.lblTotDespesas.Text)
+        Assert.Equal("5.000,00", vTela.lblTotReceitas.Text)
 
         vTela.btnAtPrevisao.PerformClick()
         vTela.btnPrevisao.PerformClick()
@@ -95,13 +97,17 @@ Public Class CaixaTeste
         Dim vAdmin As cUsuario = MUsuarios.vgUsuario
         Ambiente.SQL("Insert into usuarios (Codigo, Nome, SenhaPUK, Ativo) values ('070', 'Sem Caixa', '7070', '1')")
         MUsuarios.vgUsuario = cUsuario.Procura_UsuarioPUK("7070", vgADOComLoc)
+        Dim vPrincipal As fPrincipal = Global.Corcel.My.MyProject.Forms.fPrincipal
         Try
+            vPrincipal.Show()
             Dim vOutra As New fCaixaOrcamento
             vOutra.Show()
             Invoca(vOutra, "fMe_Activated", vOutra, EventArgs.Empty)
             Assert.True(vOutra.IsDisposed)
             Assert.Equal("Usuário sem acesso.", UltimoAlerta())
+            Assert.Same(vPrincipal, Application.OpenForms.Cast(Of Form).Last(Function(f) f.Name = "fPNAlert").Owner)
         Finally
+            vPrincipal.Close()
             MUsuarios.vgUsuario = vAdmin
             Ambiente.SQL("Delete from usuarios Where Codigo = '070'")
         End Try

@@ -70,6 +70,19 @@ Public Class VendasTeste
     End Sub
 
     <Fact>
+    Public Sub Pesquisa_ProdutoEscolhidoEntraComoNovoItem()
+        Itens(vTela, "101", "102")
+        Digita(vTela, 0, "colbQuantidade", "3")
+        QuandoAbrir(Of pGeral)(Sub(f)
+                                   f.grdPesquisa.CurrentCell = f.grdPesquisa.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(0).Value = "000103").Cells(0)
+                                   Invoca(f, "grdPesquisa_CellDoubleClick", f.grdPesquisa, New DataGridViewCellEventArgs(0, f.grdPesquisa.CurrentRow.Index))
+                               End Sub)
+        Invoca(vTela, "btnFindProdutos_Click", vTela.btnFindProdutos, EventArgs.Empty)
+        Assert.Equal({"Caneta", "Caderno", "Queijo"}, {Celula(vTela, 0, "colbDescricao"), Celula(vTela, 1, "colbDescricao"), Celula(vTela, 2, "colbDescricao")})
+        Assert.Equal("75,50", vTela.lblTotalLiquido.Text)
+    End Sub
+
+    <Fact>
     Public Sub Cliente_PorCodigoPorCPFSemCadastroEInativoRecusado()
         vTela.txtCodigoCliente.Text = "901"
         Invoca(vTela, "txtCodigoCliente_TextChangeComplete", vTela.txtCodigoCliente, EventArgs.Empty)
@@ -113,6 +126,7 @@ Public Class VendasTeste
         Invoca(vTela, "txtCodigoCliente_TextChangeComplete", vTela.txtCodigoCliente, EventArgs.Empty)
         Itens(vTela, "101", "102")
         Digita(vTela, 0, "colbQuantidade", "2")
+        vTela.txtObservacao.Text = "Entregar sexta"
         Invoca(vTela, "btnGravar_Click", vTela.btnGravar, EventArgs.Empty)
         Dim vIdPre As String = vTela.lblIdOp.Text
         Assert.True(vTela.LblGravado.Visible)
@@ -121,9 +135,12 @@ Public Class VendasTeste
         Assert.Equal("2", Ambiente.Valor("Select count(*) from opinternai Where Id_Referencia = @p0", "OPC-" & vIdPre))
 
         vTela.Vender_Click()
+        vTela.txtCPF.Text = "11144477735"
+        Invoca(vTela, "txtCPF_TextChangeComplete", vTela.txtCPF, EventArgs.Empty)
         Itens(vTela, "102")
         Invoca(vTela, "btnGravar_Click", vTela.btnGravar, EventArgs.Empty)
-        Assert.Equal("VND", Ambiente.Valor("Select CodigoTipoOp from opinternac Where Id = @p0", vTela.lblIdOp.Text))
+        Dim vIdVenda As String = vTela.lblIdOp.Text
+        Assert.Equal("VND", Ambiente.Valor("Select CodigoTipoOp from opinternac Where Id = @p0", vIdVenda))
         Assert.False(vTela.btnGravar.Enabled)
 
         Using vOutra = Abre()
@@ -133,8 +150,29 @@ Public Class VendasTeste
             Assert.Equal("Pré-Venda", vOutra.LblOperacao.Text)
             Assert.Equal("2,000", Celula(vOutra, 0, "colbQuantidade"))
             Assert.Equal("25,50", vOutra.lblTotalLiquido.Text)
+            Assert.Equal("Entregar sexta", vOutra.txtObservacao.Text)
+            vOutra.lblIdOp.Text = vIdVenda
+            vOutra.Procura_Operacao()
+            Assert.Equal("111.444.777-35", vOutra.txtCPF.Text)
+            Assert.Equal("(cliente sem cadastro)", vOutra.lblCliente.Text)
             vOutra.Close()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Vendedor_DigitadoNoItemEGravadoComEle()
+        Ambiente.SQL("Insert into usuarios (Codigo, Nome, SenhaPUK, Ativo, Vendedor) values ('061', 'Vendedora Item', '6161', '1', '1')")
+        Try
+            vTela.txtVendedor.Text = "1"
+            Invoca(vTela, "txtVendedor_TextChangeComplete", vTela.txtVendedor, EventArgs.Empty)
+            Itens(vTela, "101", "102")
+            Digita(vTela, 1, "colbVendedor", "61")
+            Assert.Equal("Vendedora Item", Celula(vTela, 1, "colbVendedor"))
+            Invoca(vTela, "btnGravar_Click", vTela.btnGravar, EventArgs.Empty)
+            Assert.Equal("001,061", Ambiente.Valor("Select group_concat(CodigoVendedor order by Item) from opinternai Where Id_Referencia = @p0", "OPC-" & vTela.lblIdOp.Text))
+        Finally
+            Ambiente.SQL("Delete from usuarios Where Codigo = '061'")
+        End Try
     End Sub
 
     <Fact>
@@ -142,6 +180,9 @@ Public Class VendasTeste
         Ambiente.SQL("Insert into dfec (Id, Numero, ParticipanteId, ValorTotal) values (7, '55', '000901', 47.5)")
         Ambiente.SQL("Insert into dfei (Id_Referencia, CodigoProduto, Quantidade, ValorUnitario, PercDesconto, ValorDesconto, Subtotal) values " &
                      "('DFE-7', '000101', 3, 10, 0, 2.5, 27.5), ('DFE-7', '000102', 4, 5, 0, 0, 20)")
+        Itens(vTela, "103")
+        Invoca(vTela, "btnGravar_Click", vTela.btnGravar, EventArgs.Empty)
+        Dim vIdAberta As String = vTela.lblIdOp.Text
         vTela.Procura_DFe(7)
         Assert.Equal("Maria Souza", vTela.lblCliente.Text)
         Assert.Equal(3, vTela.grdProdutos.Rows.Count)
@@ -149,6 +190,9 @@ Public Class VendasTeste
         Assert.Equal("8,33", Celula(vTela, 0, "colbDesconto"))
         Assert.Equal("5,00", Celula(vTela, 1, "colbValorUnitario"))
         Assert.Equal("47,50", vTela.lblTotalLiquido.Text)
+        Invoca(vTela, "btnGravar_Click", vTela.btnGravar, EventArgs.Empty)
+        Assert.NotEqual(vIdAberta, vTela.lblIdOp.Text)
+        Assert.Equal("47,50", Ambiente.Valor("Select ValorTotal from opinternac Where Id = @p0", vTela.lblIdOp.Text))
     End Sub
 
     <Fact>

@@ -63,6 +63,36 @@ Public Class WebTeste
         Assert.True(Verifica_AtualizaoEXE(vStatus))
         Assert.False(IO.File.Exists(App_Path() & "/Update.txt"))
         Assert.Equal("Error", Newtonsoft.Json.JsonConvert.DeserializeObject(Of String)(New cConsomeWSAPI With {.URLWSDL = "http://wsi.softhouse.example/api/versao/GetValue?Sistema=Outro&Tipo=exe"}.SendRequestGET(5000)))
+
+        ' An older build: the stand-in announces a newer version, whose download is not to be had.
+        Dim vBuild As String = vgVersaoBuild
+        Dim vAvisos As New List(Of String)
+        Dim vTimer As New Timer With {.Interval = 100}
+        AddHandler vTimer.Tick, Sub()
+                                    For Each vModal In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+                                        vAvisos.Add(vModal.Text)
+                                        vModal.Close()
+                                    Next
+                                End Sub
+        vgVersaoBuild = "0.9.0.0"
+        vTimer.Start()
+        Try
+            Assert.True(Verifica_AtualizaoEXE(vStatus))
+        Finally
+            vTimer.Dispose()
+            vgVersaoBuild = vBuild
+        End Try
+        Assert.Equal("Iniciando down...", IO.File.ReadAllText(App_Path() & "/Update.txt"))
+        Assert.Equal({"Aviso"}, vAvisos)
+    End Sub
+
+    <Fact>
+    Public Sub ProgramasAuxiliares_DescompactaOServidoESegueParaOProximo()
+        cFile.Apaga_Pasta("C:/VeltaTia/P.Auxiliares", True)
+        ProgramasAuxiliares(New Label)
+        Assert.StartsWith("Stand-in", IO.File.ReadAllText("C:/VeltaTia/P.Auxiliares/SumatraPDF/PDFView.exe"))
+        ProgramasAuxiliares(New Label)
+        Assert.Contains("mysqldump.rar", IO.File.ReadAllLines(App_Path() & "/Log.txt").Last)
     End Sub
 
     <Fact>
