@@ -250,7 +250,6 @@ Partial Public Class fOperacoesInt
         cCombobox.SetIndex(cboTele, cFormat.Moeda(row("ValorTele").ToString, "", -1), 0)
         If row("CodigoCliente").ToString = "" Then Procura_Cliente(row("CPF").ToString, True) Else Procura_Cliente(row("CodigoCliente"), False)
 
-
         '--- Produtos 
         Dim sSQL As String = "Select *, usuarios.nome as NomeVendedor from opinternai left join usuarios on opinternai.CodigoVendedor = usuarios.codigo Where opinternai.Id_Referencia = 'OPC-" & MySqlHelper.EscapeString(varIdOp) & "' "
         Dim dt As DataTable = vlADOCom.FillTable(sSQL)
