@@ -89,10 +89,7 @@ Public Class StartTeste
         vP.Show()
         Try
             Assert.True(vP.btnLoja.Visible)
-            QuandoAbrir(Of pGeral)(Sub(f)
-                                       f.grdPesquisa.CurrentCell = f.grdPesquisa.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(0).Value = "000002").Cells(0)
-                                       Invoca(f, "grdPesquisa_CellDoubleClick", f.grdPesquisa, New DataGridViewCellEventArgs(0, f.grdPesquisa.CurrentRow.Index))
-                                   End Sub)
+            EscolheNaPesquisa("000002")
             vP.btnLoja.PerformClick()
             Assert.Equal("11444777000161", vgEmpresaDados.CNPJ)
             Assert.Equal("Loja 002", vP.btnLoja.Text)

@@ -31,6 +31,17 @@ Public Module Tela
         vTimer.Start()
     End Sub
 
+    ''' <summary>
+    ''' Answers the next search dialog (pGeral) by choosing the row whose code is varCodigo, as a
+    ''' double click does.
+    ''' </summary>
+    Public Sub EscolheNaPesquisa(ByVal varCodigo As String)
+        QuandoAbrir(Of pGeral)(Sub(f)
+                                   f.grdPesquisa.CurrentCell = f.grdPesquisa.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(0).Value = varCodigo).Cells(0)
+                                   Invoca(f, "grdPesquisa_CellDoubleClick", f.grdPesquisa, New DataGridViewCellEventArgs(0, f.grdPesquisa.CurrentRow.Index))
+                               End Sub)
+    End Sub
+
     Public Function Invoca(ByVal varObjeto As Object, ByVal varMetodo As String, ParamArray varArgs() As Object) As Object
         Return varObjeto.GetType().GetMethod(varMetodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(varObjeto, varArgs)
     End Function
