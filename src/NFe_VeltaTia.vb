@@ -32,15 +32,17 @@ Public Class NFe_VeltaTia
         Dim vIde = No(vDoc.Root, "ide")
         Dim vEmit = No(vDoc.Root, "emit")
         Dim vDest = No(vDoc.Root, "dest")
+        Dim vEnderEmit = No(vEmit, "enderEmit")
+        Dim vEnderDest = No(vDest, "enderDest")
         Dim vInf = No(vDoc.Root, "infNFe")
         vCampos = New JObject From {
             {"Numero", Valor(vIde, "nNF")}, {"Serie", Valor(vIde, "serie")},
             {"DataEmissao", cFormat.Data(Strings.Left(Valor(vIde, "dhEmi") & Valor(vIde, "dEmi"), 10))},
             {"Chave", If(IsNothing(vInf), "", If(vInf.Attribute("Id")?.Value, "").Replace("NFe", ""))},
             {"EmitenteNome", Valor(vEmit, "xNome")}, {"EmitenteCNPJ", cFormat.Format_CPFCNPJ(Valor(vEmit, "CNPJ"), False)},
-            {"EmitenteMunicipio", Valor(No(vEmit, "enderEmit"), "xMun")}, {"EmitenteUF", Valor(No(vEmit, "enderEmit"), "UF")},
+            {"EmitenteMunicipio", Valor(vEnderEmit, "xMun")}, {"EmitenteUF", Valor(vEnderEmit, "UF")},
             {"DestinatarioNome", Valor(vDest, "xNome")}, {"DestinatarioCPF", cFormat.Format_CPFCNPJ(Valor(vDest, "CNPJ") & Valor(vDest, "CPF"), False)},
-            {"DestinatarioMunicipio", Valor(No(vDest, "enderDest"), "xMun")}, {"DestinatarioUF", Valor(No(vDest, "enderDest"), "UF")},
+            {"DestinatarioMunicipio", Valor(vEnderDest, "xMun")}, {"DestinatarioUF", Valor(vEnderDest, "UF")},
             {"ValorTotal", Numero(Valor(No(vDoc.Root, "ICMSTot"), "vNF"), 2)}}
 
         vItens = New DataTable("det")
