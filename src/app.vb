@@ -22,21 +22,21 @@ Module app
 
         If Not cFile.Exists(App_Path() & "/" & vlAppName & ".exe.config") Then
             vlDownLoad = "http://updates.example/Downs/App/" & vlAppName & ".exe.txt"
-            vlDown.Web_Down(vlDownLoad, App_Path() & "/exe.config", Nothing)
+            vlDown.Web_Down(vlDownLoad, App_Path() & "/" & vlAppName & ".exe.config", Nothing)
         End If
 
         If Not cFile.Exists(App_Path() & "/unrar.dll") Then
-            vlDownLoad = "http://updates.example/Downs/DLLs/unrar.dll"
+            vlDownLoad = "https://updates.example/Downs/DLLs/unrar.dll"
             vlDown.Web_Down(vlDownLoad, App_Path() & "/unrar.dll", Nothing)
         End If
 
         If Not cFile.Exists(App_Path() & "/Newtonsoft.Json.dll") Then
-            vlDownLoad = "http://updates.example/Downs/DLLs/Newtonsoft.Json.dll"
+            vlDownLoad = "https://updates.example/Downs/DLLs/Newtonsoft.Json.dll"
             vlDown.Web_Down(vlDownLoad, App_Path() & "/Newtonsoft.Json.dll", Nothing)
         End If
 
         If Not cFile.Exists(App_Path() & "/FontAwesome.Sharp.dll") Then
-            vlDownLoad = "http://updates.example/Downs/DLLs/FontAwesome.Sharp.dll"
+            vlDownLoad = "https://updates.example/Downs/DLLs/FontAwesome.Sharp.dll"
             vlDown.Web_Down(vlDownLoad, App_Path() & "/FontAwesome.Sharp.dll", Nothing)
         End If
 

@@ -163,6 +163,7 @@ Public Class cBancoDados
     End Function
 
     Public Sub Dispose()
+        If Not IsNothing(vADOComLoc) Then vADOComLoc.Close()
         Me.Finalize()
         System.GC.SuppressFinalize(Me)
     End Sub
@@ -371,9 +372,7 @@ Public Class cBancoDados
 
         vQuery = "Select * from " & varTabela
 
-        If InStr(varWhereOrderBy, "=") <> 0 Or
-          InStr(varWhereOrderBy, "like") <> 0 Or
-          InStr(varWhereOrderBy, "<>") <> 0 Then
+        If Text.RegularExpressions.Regex.IsMatch(varWhereOrderBy, "[=<>]|\b(like|in|is)\b", Text.RegularExpressions.RegexOptions.IgnoreCase) Then
             vQuery &= " Where " & varWhereOrderBy
 
         Else
@@ -411,7 +410,12 @@ Public Class cBancoDados
                 Dim vComando As String = "Select max(id) as MaxID from " & vRow.Table.TableName
                 Dim vAdapterLoc As MySqlDataAdapter = New MySqlDataAdapter(vComando, vADOComLoc)
                 Dim vDataSetLoc As DataTable = New DataTable
-                vAdapterLoc.Fill(vDataSetLoc)
+                Try
+                    vAdapterLoc.Fill(vDataSetLoc)
+                Catch ex As Exception
+                    vMessage = ex.Message
+                    Return -1
+                End Try
 
                 If vDataSetLoc.Rows(0)("MaxID").ToString <> "" Then
                     vRowControle = vDataSetLoc.Rows(0)
@@ -556,7 +560,7 @@ Public Class cBancoDados
 
         vDt = vCBancoO.FillTable(vComando)
 
-        If vDt.Rows.Count = 0 Then
+        If IsNothing(vDt) OrElse vDt.Rows.Count = 0 Then
             Return False
         End If
 
@@ -565,6 +569,7 @@ Public Class cBancoDados
 
         vComando = "Show table status where name = '" & MySqlHelper.EscapeString(varTabelaD) & "' "
         vDt = vCBancoD.FillTable(vComando)
+        If IsNothing(vDt) Then Return False
 
         vTableCommentD = "-99-"
         If vDt.Rows.Count = 0 Then
@@ -607,8 +612,8 @@ Public Class cBancoDados
                     vComando = "Alter table " & varTabelaD & " ADD " & vNomeCampo
                     vNomeCampo = vDtOCampos.Rows(i)("Type").ToString
                     vComando &= " " & vNomeCampo & " "
-                    vNomeCampo = vDtOCampos.Rows(i - 1)("Field").ToString
-                    vComando &= " After " & vNomeCampo
+                    vNomeCampo = If(i = 0, "", vDtOCampos.Rows(i - 1)("Field").ToString)
+                    vComando &= If(i = 0, " First", " After " & vNomeCampo)
                     vCBancoD.Comando_SQL(vComando, False)
 
 
@@ -630,7 +635,7 @@ Public Class cBancoDados
                 Dim vRt = vCBancoD.FillTable(vComando)
 
                 If vRt.Rows.Count = 0 Then
-                    vNomeCampo = vDtOIndex.Rows(i)("Column_name").ToString
+                    vNomeCampo = String.Join(", ", vDtOIndex.Select("key_name = '" & vKeyName.Replace("'", "''") & "'", "Seq_in_index").Select(Function(r) r("Column_name").ToString))
                     vComando = "Alter table " & varTabelaD & " ADD INDEX " & vKeyName & " (" & vNomeCampo & ")"
                     vCBancoD.Comando_SQL(vComando, False)
 

@@ -74,6 +74,7 @@ Partial Public Class fCaixaOrcamento
         If vlADOCom.OpenBD("") = False Then
             MsgBox("Problemas ao conectar servidor de dados.", vbOKOnly Or vbInformation, "Aviso")
             Me.Close()
+            Exit Sub
         End If
 
         If vLoad = False Then

@@ -62,7 +62,7 @@ Partial Public Class fOperacoesInt
 
         ' Keeps the right edge 4 pixels inside the parent when the fixed menu offset would push
         ' the form past it.
-        If Me.Left + Me.Width > fPrincipal.Width Then Me.Left = fPrincipal.Width - Me.Width - 4
+        If Me.Left + Me.Width > fPrincipal.Left + fPrincipal.Width Then Me.Left = fPrincipal.Left + fPrincipal.Width - Me.Width - 4
 
         If varServidorWebBool Then
             vlADOCom = vgADOComWeb
@@ -84,6 +84,7 @@ Partial Public Class fOperacoesInt
         If Not vlADOCom.OpenBD("") Then
             MsgBox("Problemas ao conectar servidor de dados.", MsgBoxStyle.Information, "Aviso")
             Me.Close()
+            Exit Sub
         End If
 
         If Not vLoad Then Active_Load()
@@ -176,7 +177,7 @@ Partial Public Class fOperacoesInt
         Habilita_Controles()
         lblTotalLiquido.Text = "0,00"
 
-        If LblOperacao.Text <> "Vender" Then btnGravar.Enabled = True
+        If LblOperacao.Text <> "Orçamento" Then btnGravar.Enabled = True
 
         grdProdutos.Select()
 

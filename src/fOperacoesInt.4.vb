@@ -110,6 +110,7 @@ Partial Public Class fOperacoesInt
         lblCliente.Text = ""
         txtCodigoCliente.Text = ""
         txtCPF.Text = ""
+        LblCreditoSuspenso.Visible = False
         '--
         Dim vCampos As String = ""
         Dim vSQL As String = "Select * from clientes "
@@ -147,7 +148,6 @@ Partial Public Class fOperacoesInt
 
             Else
                 ' Verifica se o cliente está com crédito suspenso
-                LblCreditoSuspenso.Visible = False
                 txtCodigoCliente.Text = row("Codigo").ToString
                 txtCPF.Text = row("CPF").ToString
                 lblCliente.Text = row("Nome").ToString
@@ -456,12 +456,12 @@ Loop_Pesq:
         If lblOpOrig.Text <> "DFe" Then
             If IsNumeric(row("PrecoPromocao").ToString) Then
                 ' A promotion needs a numeric price and a valid start date that has already
-                ' passed. If a valid end date exists, it must be at least one day after now.
+                ' passed. If a valid end date exists, the promotion runs through that day.
                 ' Without one, the promotion is open-ended.
                 If IsDate(row("DataEntradaPromocao").ToString) Then
                     If row("DataEntradaPromocao").ToString <= Date.Now Then
                         If IsDate(row("DataFimPromocao").ToString) Then
-                            If row("DataFimPromocao").ToString >= Date.Now.AddDays(1) Then
+                            If row("DataFimPromocao").ToString >= Date.Today Then
                                 grdProdutos.Rows(varRProd).Cells("colbValorUnitario").Value = cFormat.Moeda(row("PrecoPromocao").ToString, "", -1)
                                 grdProdutos.Rows(varRProd).Cells("colbDescricao").Value = "(P) - " & row("Descricao").ToString
                                 grdProdutos.Rows(varRProd).Cells("colbDescricao").Style.ForeColor = Color.Green

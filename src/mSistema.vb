@@ -17,7 +17,7 @@ Module mSistema
             varVersaoEXE = Verifica_Versao_ArquivoExe()
             If varVersaoEXE <> vgVersaoBuild And varVersaoEXE.Contains("Err") = False Then
                 cFile.GravaTXT(App_Path() & "/Update.txt", Date.Now & " - Atualização disponível : " & varVersaoEXE, False)
-                If IsNothing(vlblStatus.Text) = False Then
+                If IsNothing(vlblStatus) = False Then
                     vlblStatus.Text = "Atualização disponível : " & varVersaoEXE
                 End If
                 Atualiza_Versao_EXE(vlblStatus)
@@ -142,6 +142,7 @@ Module mSistema
 
 
         Next
+        varADOComWeb.Dispose()
 
         AutoCorrecoes()
 
@@ -158,25 +159,25 @@ Module mSistema
 
         'PDFView
         If cFile.Exists("C:\VeltaTia\P.Auxiliares\SumatraPDF\PDFView.exe") = False Then
-            vlblStatus.Text = "Baixando P.Auxiliares... PDFView"
+            If IsNothing(vlblStatus) = False Then vlblStatus.Text = "Baixando P.Auxiliares... PDFView"
             Application.DoEvents()
 
             varURL = "http://softhouse.example/Downs/Programas/P.Auxiliares/PDFView.rar"
             cFile.MKDirSub("C:\VeltaTia\P.Auxiliares\SumatraPDF\", True)
             Down.Web_Down(varURL, "C:\VeltaTia\P.Auxiliares\SumatraPDF\PDFView.rar", vlblStatus)
 
-            vlblStatus.Text = "Baixando P.Auxiliares... PDFView - Pronto"
+            If IsNothing(vlblStatus) = False Then vlblStatus.Text = "Baixando P.Auxiliares... PDFView - Pronto"
             Application.DoEvents()
             RAR_Descompacta("C:\VeltaTia\P.Auxiliares\SumatraPDF\PDFView.rar", "C:\VeltaTia\P.Auxiliares\SumatraPDF\")
         ElseIf cFile.Exists("C:\VeltaTia\P.Auxiliares\mysqldump.exe") = False Then
-            vlblStatus.Text = "Baixando P.Auxiliares... mysql"
+            If IsNothing(vlblStatus) = False Then vlblStatus.Text = "Baixando P.Auxiliares... mysql"
             Application.DoEvents()
 
             varURL = "http://softhouse.example/Downs/Programas/P.Auxiliares/mysqldump.rar"
             cFile.MKDirSub("C:\VeltaTia\P.Auxiliares\", True)
             Down.Web_Down(varURL, "C:\VeltaTia\P.Auxiliares\mysqldump.rar", vlblStatus)
 
-            vlblStatus.Text = "Baixando P.Auxiliares... PDFView - Pronto"
+            If IsNothing(vlblStatus) = False Then vlblStatus.Text = "Baixando P.Auxiliares... PDFView - Pronto"
             Application.DoEvents()
             RAR_Descompacta("C:\VeltaTia\P.Auxiliares\mysqldump.rar", "C:\VeltaTia\P.Auxiliares\")
         End If
@@ -214,7 +215,7 @@ Module mSistema
         'baixa unrar.dll
         cFile.GravaTXT(App_Path() & "/Update.txt", "Verificando dll...", False)
         If System.IO.File.Exists(App_Path() & "/unrar.dll") = False Then
-            If IsNothing(vlblStatus.Text) = False Then
+            If IsNothing(vlblStatus) = False Then
                 vlblStatus.Text = "Down unrar.dll"
                 Application.DoEvents()
             End If
@@ -254,8 +255,7 @@ Module mSistema
         End If
 
         Dim varDown As New cDown
-        If varDown.Web_Down(varURLApp, varArquivo, vlblStatus) = True Then
-            DownloadCompletoApp(varArquivoRAR)
+        If varDown.Web_Down(varURLApp, varArquivo, vlblStatus) = True AndAlso DownloadCompletoApp(varArquivoRAR) Then
             Limpa_Pasta_App(App_Path())
 
             cFile.Apaga_Pasta(App_Path() & "\Atualizacoes", False)
@@ -302,7 +302,7 @@ Module mSistema
         End If
     End Sub
 
-    Private Sub DownloadCompletoApp(ByVal varArquivoRAR As String)
+    Private Function DownloadCompletoApp(ByVal varArquivoRAR As String) As Boolean
         Dim varArquivo As String = App_Path() & "\Atualizacoes\" & varArquivoRAR
 
         RAR_Descompacta(varArquivo, App_Path() & "\Atualizacoes\")
@@ -312,28 +312,30 @@ Module mSistema
         Catch ex As Exception
         End Try
 
-        Copia_Arquivos(App_Path() & "\Atualizacoes")
+        Return Copia_Arquivos(App_Path() & "\Atualizacoes")
 
-    End Sub
-    Private Sub Copia_Arquivos(ByVal varPasta As String)
+    End Function
+    Private Function Copia_Arquivos(ByVal varPasta As String) As Boolean
         Dim oDir As System.IO.DirectoryInfo
         Dim subitem As System.IO.DirectoryInfo
         Dim sfile As System.IO.FileInfo
 
         'Recursive method for directories /////////////////////////////////////////////////////////////////////////
+        Copia_Arquivos = True
         oDir = New System.IO.DirectoryInfo(varPasta)
         For Each subitem In oDir.GetDirectories
             cFile.MKDirSub(subitem.FullName.Replace("\Atualizacoes", ""), False)
-            Copia_Arquivos(subitem.FullName)
+            If Copia_Arquivos(subitem.FullName) = False Then Copia_Arquivos = False
         Next subitem
         'Files of this directory
         For Each sfile In oDir.GetFiles
             Try
                 My.Computer.FileSystem.CopyFile(sfile.FullName, (sfile.FullName.Replace("\Atualizacoes", "")), True)
             Catch ex As Exception
+                Copia_Arquivos = False
             End Try
         Next sfile
-    End Sub
+    End Function
 
     Private Sub Limpa_Pasta_App(ByVal varPasta As String)
         Dim oDir As System.IO.DirectoryInfo
@@ -450,6 +452,7 @@ Module mSistema
             cBancoDados.Compara_Tabelas(varADOComWeb, varTabelaNome, varTabelaVersao, vgADOComLoc, varTabelaNome, vlblStatus)
             If IsNothing(vlblStatus) = False Then vlblStatus.ForeColor = varOldColor
         Next
+        varADOComWeb.Dispose()
     End Sub
 
 

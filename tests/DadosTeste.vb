@@ -24,18 +24,19 @@ Public Class DadosTeste
             Try
                 vBanco.BD.Comando_SQL("Insert into tipoopi (Codigo) values ('XXX')")
                 vBanco.BD.Comando_SQL("Insert into clientes (Codigo, Nome) values ('000009', 'Mantido')")
-                BancoNovo.Modelo("ALTER TABLE clientes ADD Email VARCHAR(100) NOT NULL DEFAULT '' AFTER Nome; " &
+                BancoNovo.Modelo("ALTER TABLE clientes ADD Email VARCHAR(100) NOT NULL DEFAULT '' AFTER Nome, ADD INDEX idx_nome_cpf (Nome, CPF); " &
                                  "UPDATE _tabelas SET Versao = '2' WHERE TabelaNome in ('clientes', 'tipoopi')")
                 Verifica_AtualizaoTabelas(New Label)
 
                 Assert.Equal("2", Comentario(vBanco.BD, "clientes"))
                 Assert.Equal(1, vBanco.BD.FillTable("SHOW Fields from clientes where field = 'Email'").Rows.Count)
+                Assert.Equal(2, vBanco.BD.FillTable("SHOW index from clientes where key_name = 'idx_nome_cpf'").Rows.Count)
                 Assert.Equal(1, vBanco.BD.FillTable("clientes", "Nome = 'Mantido'").Rows.Count)
                 Assert.Equal("2", Comentario(vBanco.BD, "tipoopi"))
                 Assert.Equal(0, vBanco.BD.FillTable("tipoopi", "Codigo = 'XXX'").Rows.Count)
                 Assert.Equal(4, vBanco.BD.FillTable("tipoopi", "Id <> ''").Rows.Count)
             Finally
-                BancoNovo.Modelo("ALTER TABLE clientes DROP Email; UPDATE _tabelas SET Versao = '1' WHERE TabelaNome in ('clientes', 'tipoopi')")
+                BancoNovo.Modelo("ALTER TABLE clientes DROP Email, DROP INDEX idx_nome_cpf; UPDATE _tabelas SET Versao = '1' WHERE TabelaNome in ('clientes', 'tipoopi')")
             End Try
         End Using
     End Sub

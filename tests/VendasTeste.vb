@@ -8,7 +8,9 @@ Public Class VendasTeste
         Ambiente.SQL("Delete from produtos Where CodigoProduto like '0001%'; Delete from clientes Where Codigo like '0009%'; Delete from opinternac; Delete from opinternai; Delete from dfec; Delete from dfei")
         Ambiente.SQL("Insert into produtos (CodigoProduto, CodigoBarras, Descricao, Unidade, PrecoVenda) values " &
                      "('000101', '', 'Caneta', 'UN', 10), ('000102', '7890000001020', 'Caderno', 'UN', 5.5), ('000103', '2000103', 'Queijo', 'KG', 40)")
+        Ambiente.SQL("Insert into produtos (CodigoProduto, Descricao, Unidade, PrecoVenda, PrecoPromocao, DataEntradaPromocao, DataFimPromocao) values ('000104', 'Borracha', 'UN', 2, 1.5, CURDATE() - INTERVAL 3 DAY, CURDATE())")
         Ambiente.SQL("Insert into clientes (Codigo, Nome, CPF, Ativo) values ('000901', 'Maria Souza', '529.982.247-25', '1'), ('000902', 'Inativo', '', '0')")
+        Ambiente.SQL("Insert into clientes (Codigo, Nome, Ativo, BloquearCredito) values ('000903', 'Credito Suspenso', '1', '1')")
         vTela = Abre()
     End Sub
 
@@ -67,6 +69,11 @@ Public Class VendasTeste
         Digita(vTela, 1, "colbCodigoProduto", "999999")
         Assert.Equal(3, vTela.grdProdutos.Rows.Count)
         Assert.StartsWith("Produto não encontrado", UltimoAlerta())
+
+        ' A promotion that ends today still gives its price.
+        Itens(vTela, "104")
+        Assert.Equal("(P) - Borracha", Celula(vTela, 2, "colbDescricao"))
+        Assert.Equal("1,50", Celula(vTela, 2, "colbValorUnitario"))
     End Sub
 
     <Fact>
@@ -95,9 +102,14 @@ Public Class VendasTeste
         Invoca(vTela, "txtCPF_TextChangeComplete", vTela.txtCPF, EventArgs.Empty)
         Assert.Equal("", vTela.lblCliente.Text)
 
+        vTela.txtCodigoCliente.Text = "903"
+        Invoca(vTela, "txtCodigoCliente_TextChangeComplete", vTela.txtCodigoCliente, EventArgs.Empty)
+        Assert.True(vTela.LblCreditoSuspenso.Visible)
+
         vTela.txtCodigoCliente.Text = "902"
         Invoca(vTela, "txtCodigoCliente_TextChangeComplete", vTela.txtCodigoCliente, EventArgs.Empty)
         Assert.Equal("", vTela.lblCliente.Text)
+        Assert.False(vTela.LblCreditoSuspenso.Visible)
         Assert.Equal("Cliente inativo.", UltimoAlerta())
     End Sub
 
@@ -138,6 +150,9 @@ Public Class VendasTeste
         Invoca(vTela, "btnGravar_Click", vTela.btnGravar, EventArgs.Empty)
         Dim vIdVenda As String = vTela.lblIdOp.Text
         Assert.Equal("VND", Ambiente.Valor("Select CodigoTipoOp from opinternac Where Id = @p0", vIdVenda))
+        Assert.False(vTela.btnGravar.Enabled)
+        vTela.btnAOrcamento.PerformClick()
+        Invoca(vTela, "btnDesfazer_Click", vTela.btnDesfazer, EventArgs.Empty)
         Assert.False(vTela.btnGravar.Enabled)
 
         Using vOutra = Abre()

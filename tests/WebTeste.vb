@@ -78,12 +78,13 @@ Public Class WebTeste
         vTimer.Start()
         Try
             Assert.True(Verifica_AtualizaoEXE(vStatus))
+            Assert.True(Verifica_AtualizaoEXE())
         Finally
             vTimer.Dispose()
             vgVersaoBuild = vBuild
         End Try
         Assert.Equal("Iniciando down...", IO.File.ReadAllText(App_Path() & "/Update.txt"))
-        Assert.Equal({"Aviso"}, vAvisos)
+        Assert.Equal({"Aviso", "Aviso"}, vAvisos)
     End Sub
 
     <Fact>

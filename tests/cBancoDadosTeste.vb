@@ -26,8 +26,11 @@ Public Class cBancoDadosTeste
         Assert.Equal(2, vBD.FillTable("pagamentos", "Id_Referencia = 'OPC-900'").Rows.Count)
         Dim vOrdem As DataTable = vBD.FillTable("pagamentos", "order by DescricaoPagamento")
         Assert.Equal("A", vOrdem.Rows(0)("DescricaoPagamento"))
+        Assert.Equal(1, vBD.FillTable("pagamentos", "Id_Referencia IN ('OPC-901')").Rows.Count)
         Assert.Equal(3, vBD.Comando_SQL("Delete from pagamentos Where Id_Referencia like 'OPC-90%'"))
         Assert.Equal(-999, vBD.Comando_SQL("Delete from tabela_que_nao_existe"))
+        vBD.Dispose()
+        Assert.Equal(ConnectionState.Closed, vBD.State())
     End Sub
 
     <Fact>
