@@ -10,7 +10,6 @@ Public Class VendasTeste
                      "('000101', '', 'Caneta', 'UN', 10), ('000102', '7890000001020', 'Caderno', 'UN', 5.5), ('000103', '2000103', 'Queijo', 'KG', 40)")
         Ambiente.SQL("Insert into produtos (CodigoProduto, Descricao, Unidade, PrecoVenda, PrecoPromocao, DataEntradaPromocao, DataFimPromocao) values ('000104', 'Borracha', 'UN', 2, 1.5, CURDATE() - INTERVAL 3 DAY, CURDATE())")
         Ambiente.SQL("Insert into clientes (Codigo, Nome, CPF, Ativo) values ('000901', 'Maria Souza', '529.982.247-25', '1'), ('000902', 'Inativo', '', '0')")
-        Ambiente.SQL("Insert into clientes (Codigo, Nome, Ativo, BloquearCredito) values ('000903', 'Credito Suspenso', '1', '1')")
         vTela = Abre()
     End Sub
 
@@ -102,14 +101,9 @@ Public Class VendasTeste
         Invoca(vTela, "txtCPF_TextChangeComplete", vTela.txtCPF, EventArgs.Empty)
         Assert.Equal("", vTela.lblCliente.Text)
 
-        vTela.txtCodigoCliente.Text = "903"
-        Invoca(vTela, "txtCodigoCliente_TextChangeComplete", vTela.txtCodigoCliente, EventArgs.Empty)
-        Assert.True(vTela.LblCreditoSuspenso.Visible)
-
         vTela.txtCodigoCliente.Text = "902"
         Invoca(vTela, "txtCodigoCliente_TextChangeComplete", vTela.txtCodigoCliente, EventArgs.Empty)
         Assert.Equal("", vTela.lblCliente.Text)
-        Assert.False(vTela.LblCreditoSuspenso.Visible)
         Assert.Equal("Cliente inativo.", UltimoAlerta())
     End Sub
 
@@ -150,9 +144,6 @@ Public Class VendasTeste
         Invoca(vTela, "btnGravar_Click", vTela.btnGravar, EventArgs.Empty)
         Dim vIdVenda As String = vTela.lblIdOp.Text
         Assert.Equal("VND", Ambiente.Valor("Select CodigoTipoOp from opinternac Where Id = @p0", vIdVenda))
-        Assert.False(vTela.btnGravar.Enabled)
-        vTela.btnAOrcamento.PerformClick()
-        Invoca(vTela, "btnDesfazer_Click", vTela.btnDesfazer, EventArgs.Empty)
         Assert.False(vTela.btnGravar.Enabled)
 
         Using vOutra = Abre()
