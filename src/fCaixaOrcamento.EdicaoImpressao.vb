@@ -8,14 +8,14 @@ Partial Public Class fCaixaOrcamento
 
     Private Sub grdFluxo_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grdFluxo.CellEndEdit
 
-        Dim varRowgd As Integer
+        Dim varColgd As Integer
         Dim varColBD As String
         Dim varRowLin As Integer
 
-        varRowgd = e.ColumnIndex.ToString * 1
+        varColgd = e.ColumnIndex
 
         ' The column's name, not its position, selects the due-date column.
-        varColBD = sender.Columns(varRowgd).Name
+        varColBD = sender.Columns(varColgd).Name
         varRowLin = sender.CurrentRow.Index
 
         'Grava Vencimento em Fluxo Previsto

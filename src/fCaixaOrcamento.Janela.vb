@@ -11,11 +11,11 @@ Partial Public Class fCaixaOrcamento
         ' the form moves by the pointer's shift from that spot, so the grab point stays under the
         ' cursor.
         If e.Button = MouseButtons.None Then
-            ck = e.X
-            cl = e.Y
+            mouseX = e.X
+            mouseY = e.Y
         Else
-            Left += e.X - ck
-            Top += e.Y - cl
+            Left += e.X - mouseX
+            Top += e.Y - mouseY
         End If
     End Sub
 
@@ -25,11 +25,11 @@ Partial Public Class fCaixaOrcamento
     ''' </summary>
     Private Sub pnlTitulo_MouseMove(sender As Object, e As MouseEventArgs) Handles pnlTitulo.MouseMove
         If e.Button = MouseButtons.None Then
-            cm = e.X
-            cn = e.Y
+            mouseXPainel = e.X
+            mouseYPainel = e.Y
         Else
-            Left += e.X - cm
-            Top += e.Y - cn
+            Left += e.X - mouseXPainel
+            Top += e.Y - mouseYPainel
         End If
     End Sub
 

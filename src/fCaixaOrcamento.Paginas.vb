@@ -1,7 +1,7 @@
 Partial Public Class fCaixaOrcamento
 
-    ' Drag offsets of the title label (ck, cl) and of the title panel (cm, cn).
-    Dim ck, cl, cm, cn As Integer
+    ' Drag offsets of the title label and of the title panel.
+    Dim mouseX, mouseY, mouseXPainel, mouseYPainel As Integer
 
     Private Shared Function Moeda(ByVal varValor As Double) As String
         Return cFormat.Moeda(varValor, "0,00", 2)

@@ -50,7 +50,7 @@ Partial Public Class fOperacoesInt
 
             Habilita_Controles()
 
-further_processing_needed:
+Loop_Linhas:
 
             Dim vlLinha As Integer
 
@@ -65,7 +65,7 @@ further_processing_needed:
                         ' recalculated again.
                         grdProdutos.Rows.Remove(grdProdutos.Rows(vlLinha))
                         'Não há mais para retornar, vendido tudo!
-                        GoTo further_processing_needed
+                        GoTo Loop_Linhas
                     Else
                         ' The colbRetorno value becomes the sale quantity; for example, 3 there
                         ' sells 3.

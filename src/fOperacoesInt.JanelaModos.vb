@@ -212,7 +212,7 @@ Partial Public Class fOperacoesInt
         cPermissoes.ImpressaoNFCe = cUsuario.Usuario_Acesso(vgEmpresaDados.CNPJ, lblTitulo.Text, "NFCe-Impressao", vgUsuario, vlADOCom)
     End Sub
 
-    Private Sub btnAReserva_Click(sender As Object, e As EventArgs) Handles btnACondicional.Click
+    Private Sub btnACondicional_Click(sender As Object, e As EventArgs) Handles btnACondicional.Click
         ' A saved operation on screen is cleared only when switching from a different mode.
         If LblGravado.Visible And LblOperacao.Text <> "Condicional" Then Limpa_Tela()
         LblOperacao.Text = "Condicional"
@@ -275,7 +275,7 @@ Partial Public Class fOperacoesInt
 
     End Sub
 
-    Private Sub btnACadastro_Click(sender As Object, e As EventArgs) Handles btnAPreVenda.Click
+    Private Sub btnAPreVenda_Click(sender As Object, e As EventArgs) Handles btnAPreVenda.Click
         If LblGravado.Visible Then Limpa_Tela()
         LblOperacao.Text = "Pré-Venda"
         LblOperacao.ForeColor = Color.SeaGreen
