@@ -14,7 +14,7 @@ Module app
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
 
-        SetProcessDpiAwareness(2)
+        SetProcessDpiAwareness(DpiAwareness.PerMonitorAware)
 
         Dim vlDownLoad As String = ""
         Dim vlDown As New cDown()

@@ -755,8 +755,6 @@ Public Class cBancoDados
 
         For i = 0 To vDataSetLoc.Rows.Count - 1
 
-            Dim vId As String = vDataSetLoc.Rows(i)("ID")
-
             If vDataSetLoc.Rows(i)("Time").ToString * 1 > varTime Then
                 Comando_SQL("Kill " & vDataSetLoc.Rows(i)("ID").ToString, False)
             End If

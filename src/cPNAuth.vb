@@ -174,8 +174,7 @@ Public Class cPNAuth
         Dim vJsonResponse = wsAPI.SendRequestPOST("application/json", 10000)
         If vJsonResponse.ToString.Contains("200") Then
             Dim vJsonFields = cJSon.GetJSonValue(vJsonResponse, "fields")
-            Dim vPayPIX = cJSon.GetJSonValue(vJsonFields, "PIX")
-            Return vPayPIX
+            Return cJSon.GetJSonValue(vJsonFields, "PIX")
 
         End If
 

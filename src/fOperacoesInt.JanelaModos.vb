@@ -93,14 +93,12 @@ Partial Public Class fOperacoesInt
     Private Sub fMe_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
 
         ' Enter acts like Tab, except in fields where Enter is kept for the field itself.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
 
             If Me.ActiveControl.Name = "txtCPF" Then Exit Sub
             If Me.ActiveControl.Name = "txtObservacao" Then Exit Sub
             If Me.ActiveControl.Name = "txtLimiteCredito" Then Exit Sub
-            Dim tecla As Control
-            tecla = CType(sender, Control)
-            tecla.SelectNextControl(Me.ActiveControl, True, True, True, True)
+            SelectNextControl(Me.ActiveControl, True, True, True, True)
             e.Handled = True
         End If
 

@@ -436,7 +436,7 @@ Loop_Pesq:
                     ' becomes 0.5001 and is shown as "0.500". The first seven characters are then
                     ' retried as a barcode only. If the conversion fails, the catch falls through
                     ' and the row is removed.
-                    varQtde = CDbl(Mid(varCodigo, 8, 5)) * 1 / 1000 + 0.0001
+                    varQtde = CDbl(Mid(varCodigo, 8, 5)) / 1000 + 0.0001
                     varCodigo = Mid(varCodigo, 1, 7)
                     varWhere = "Where CodigoBarras = '" & MySqlHelper.EscapeString(varCodigo) & "' "
                     GoTo Loop_Pesq

@@ -97,8 +97,6 @@ Module mSistema
 
         Dim TabelaComandos = varADOComWeb.FillTable(vComando)
         For T As Integer = 0 To TabelaComandos.Rows.Count - 1
-            Dim varHora = Format(Now, "HH:mm:ss")
-
             Dim varTipo = TabelaComandos.Rows(T)("comando").ToString
 
             If varTipo = "autoatualiza" Then
