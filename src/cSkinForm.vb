@@ -158,28 +158,28 @@ Public Class cSkinForm
     ''' </summary>
     Private Shared Sub SubControls(ByVal b As Bitmap, ByVal varControl As Windows.Forms.Control)
         For k As Integer = 0 To varControl.Controls.Count - 1
-            Dim i = varControl.Controls.Item(k)
-            If TypeOf i Is TabPage Then i.BackColor = Get_Color(b, 55, 50)
+            Dim vCtl = varControl.Controls.Item(k)
+            If TypeOf vCtl Is TabPage Then vCtl.BackColor = Get_Color(b, 55, 50)
 
-            If TypeOf i Is Label Then
+            If TypeOf vCtl Is Label Then
                 ' Name prefix selects the style: "L" labels change only when transparent. "l"
                 ' labels get a foreground when transparent, and otherwise both a foreground and a
                 ' background.
-                If i.BackColor = Color.Transparent And cFormat.Left(i.Name, 1) = "L" Then i.ForeColor = Get_Color(b, 62, 70)
-                If cFormat.Left(i.Name, 1) = "l" Then
-                    If i.BackColor = Color.Transparent Then
-                        i.ForeColor = Get_Color(b, 62, 90)
+                If vCtl.BackColor = Color.Transparent And cFormat.Left(vCtl.Name, 1) = "L" Then vCtl.ForeColor = Get_Color(b, 62, 70)
+                If cFormat.Left(vCtl.Name, 1) = "l" Then
+                    If vCtl.BackColor = Color.Transparent Then
+                        vCtl.ForeColor = Get_Color(b, 62, 90)
                     Else
-                        i.ForeColor = Get_Color(b, 82, 90)
-                        i.BackColor = Get_Color(b, 94, 90)
+                        vCtl.ForeColor = Get_Color(b, 82, 90)
+                        vCtl.BackColor = Get_Color(b, 94, 90)
                     End If
 
                 End If
 
             End If
 
-            If TypeOf i Is PN_Text Then
-                With CType(i, PN_Text)
+            If TypeOf vCtl Is PN_Text Then
+                With CType(vCtl, PN_Text)
                     .ForeColor = Get_Color(b, 62, 90)
                     .PN_BackColorText = Get_Color(b, 72, 90)
                     .PN_BorderColorOn = Get_Color(b, 78, 90)
@@ -187,10 +187,10 @@ Public Class cSkinForm
 
             End If
 
-            If TypeOf i Is CheckBox Then i.ForeColor = Get_Color(b, 30, 5)
+            If TypeOf vCtl Is CheckBox Then vCtl.ForeColor = Get_Color(b, 30, 5)
 
-            If TypeOf i Is FontAwesome.Sharp.IconButton Then
-                With CType(i, FontAwesome.Sharp.IconButton)
+            If TypeOf vCtl Is FontAwesome.Sharp.IconButton Then
+                With CType(vCtl, FontAwesome.Sharp.IconButton)
 
                     ' The cursor acts as a marker. A Default-cursor button gets hover and press
                     ' colours equal to its background, so it shows no feedback.
@@ -213,9 +213,9 @@ Public Class cSkinForm
             End If
 
             ' Buttons placed directly on pnlTitulo are skipped here.
-            If TypeOf i Is PN_BtnFA AndAlso i.Parent.Name <> "pnlTitulo" Then
-                With CType(i, PN_BtnFA)
-                    If i.Text = "" Then .IconColor = Get_Color(b, 30, 5)
+            If TypeOf vCtl Is PN_BtnFA AndAlso vCtl.Parent.Name <> "pnlTitulo" Then
+                With CType(vCtl, PN_BtnFA)
+                    If vCtl.Text = "" Then .IconColor = Get_Color(b, 30, 5)
 
                     If .PN_Style <> "" Then
                         .Cursor = Cursors.Hand
@@ -254,8 +254,8 @@ Public Class cSkinForm
             End If
 
 
-            If TypeOf i Is System.Windows.Forms.DataGridView Then
-                With CType(i, DataGridView)
+            If TypeOf vCtl Is System.Windows.Forms.DataGridView Then
+                With CType(vCtl, DataGridView)
                     .ColumnHeadersDefaultCellStyle.ForeColor = Get_Color(b, 30, 5)
                     ' Grid lines take the header text colour blended two thirds toward white, as
                     ' in Skin_Form.
@@ -268,19 +268,19 @@ Public Class cSkinForm
 
             End If
 
-            If TypeOf i Is TabControl Then
-                SubControls(b, i)
+            If TypeOf vCtl Is TabControl Then
+                SubControls(b, vCtl)
             End If
 
-            If TypeOf i Is Panel Then
+            If TypeOf vCtl Is Panel Then
                 ' Colour is set before recursing, so children that copy Parent.BackColor see the
                 ' skin colour.
-                i.BackColor = Get_Color(b, 55, 50)
-                SubControls(b, i)
+                vCtl.BackColor = Get_Color(b, 55, 50)
+                SubControls(b, vCtl)
             End If
 
-            If TypeOf i Is GroupBox Then
-                SubControls(b, i)
+            If TypeOf vCtl Is GroupBox Then
+                SubControls(b, vCtl)
             End If
 
         Next
